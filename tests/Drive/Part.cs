@@ -1,0 +1,137 @@
+using System;
+using System.Diagnostics;
+using System.IO;
+using System.Linq;
+using System.Reflection;
+using System.Windows.Forms;
+
+namespace Drive
+{
+    /// <summary>
+    /// One part's Form1, shown (so that Load runs) on a temporary rack file of its own, with the
+    /// controls reached by their names in the form's code.
+    /// </summary>
+    public sealed class Part : IDisposable
+    {
+        public readonly Form Form;
+        public readonly string RackPath;
+
+        public Part(string assembly, params string[] rack)
+        {
+            RackPath = Path.GetTempFileName();
+            File.WriteAllLines(RackPath, rack);
+            Environment.SetEnvironmentVariable("IO_RACK", RackPath);
+            Type type = Assembly.Load(assembly).GetTypes().Single(t => t.Name == "Form1");
+            Form = (Form)Activator.CreateInstance(type);
+            Form.Show();
+            Application.DoEvents();
+        }
+
+        /// <summary>A control or component of the form: a field in C#, a WithEvents property in VB.</summary>
+        public T Get<T>(string name)
+        {
+            const BindingFlags flags = BindingFlags.Instance | BindingFlags.Static | BindingFlags.Public | BindingFlags.NonPublic;
+            FieldInfo field = Form.GetType().GetField(name, flags);
+            return (T)(field != null ? field.GetValue(Form) : Form.GetType().GetProperty(name, flags).GetValue(Form, null));
+        }
+
+        public string Text(string name)
+        {
+            return Get<Control>(name).Text;
+        }
+
+        public void SetText(string name, string text)
+        {
+            Get<Control>(name).Text = text;
+            Application.DoEvents();
+        }
+
+        public void Check(string name, bool value)
+        {
+            Get<CheckBox>(name).Checked = value;
+            Application.DoEvents();
+        }
+
+        public void Click(string name)
+        {
+            Get<Button>(name).PerformClick();
+            Application.DoEvents();
+        }
+
+        /// <summary>Picks the item of a combo box that shows the text.</summary>
+        public void Pick(string name, string item)
+        {
+            ComboBox box = Get<ComboBox>(name);
+            box.SelectedIndex = box.Items.IndexOf(item);
+            Application.DoEvents();
+        }
+
+        public bool Red(string name)
+        {
+            return Get<Control>(name).BackColor == System.Drawing.Color.Red;
+        }
+
+        public bool TimerOn(string name)
+        {
+            return Get<Timer>(name).Enabled;
+        }
+
+        /// <summary>The value of a key in the rack file, or null.</summary>
+        public string Rack(string key)
+        {
+            string line = File.ReadAllLines(RackPath).FirstOrDefault(l => l.StartsWith(key + "="));
+            return line == null ? null : line.Substring(key.Length + 1);
+        }
+
+        /// <summary>Sets a key in the rack file as a user would, while the part runs.</summary>
+        public void SetRack(string key, string value)
+        {
+            string[] lines = File.ReadAllLines(RackPath).Where(l => !l.StartsWith(key + "=")).ToArray();
+            File.WriteAllLines(RackPath, lines.Concat(new[] { key + "=" + value }));
+        }
+
+        /// <summary>Runs the form's messages, timers included, until the condition holds.</summary>
+        public bool Until(Func<bool> condition, int milliseconds = 5000)
+        {
+            Stopwatch watch = Stopwatch.StartNew();
+            while (!condition())
+            {
+                if (watch.ElapsedMilliseconds > milliseconds)
+                    return false;
+                Application.DoEvents();
+                System.Threading.Thread.Sleep(5);
+            }
+            return true;
+        }
+
+        /// <summary>
+        /// Clicks a button and answers the message box it shows; returns whether one was shown.
+        /// </summary>
+        public bool ClickAndAnswer(string name, DialogResult answer)
+        {
+            bool shown = false;
+            Timer answerer = new Timer { Interval = 100 };
+            answerer.Tick += (sender, e) =>
+            {
+                foreach (Form box in Application.OpenForms.Cast<Form>().Where(f => f != Form).ToList())
+                {
+                    shown = true;
+                    box.DialogResult = answer;
+                }
+            };
+            answerer.Start();
+            Click(name);
+            answerer.Dispose();
+            return shown;
+        }
+
+        public void Dispose()
+        {
+            Form.Dispose();
+            Wincon.Wcon.i87K_Close_COM();
+            DCONCE.Dcon.UART.Close_Com(2);
+            DCONCE.Dcon.UART.Close_Com(3);
+            File.Delete(RackPath);
+        }
+    }
+}
