@@ -3,6 +3,7 @@ using System.Diagnostics;
 using System.IO;
 using System.Linq;
 using System.Reflection;
+using System.Runtime.InteropServices;
 using System.Windows.Forms;
 
 namespace Drive
@@ -15,6 +16,30 @@ namespace Drive
     {
         public readonly Form Form;
         public readonly string RackPath;
+
+        [DllImport("libX11")]
+        static extern IntPtr XOpenDisplay(IntPtr name);
+
+        [DllImport("libX11")]
+        static extern int XCloseDisplay(IntPtr display);
+
+        /// <summary>
+        /// Windows Forms under Mono tries the display once for the whole process, and under Xvfb a
+        /// run now and then failed on that first try: wait until the display answers.
+        /// </summary>
+        static Part()
+        {
+            for (int tries = 0; tries < 50; tries++)
+            {
+                IntPtr display = XOpenDisplay(IntPtr.Zero);
+                if (display != IntPtr.Zero)
+                {
+                    XCloseDisplay(display);
+                    return;
+                }
+                System.Threading.Thread.Sleep(200);
+            }
+        }
 
         public Part(string assembly, params string[] rack)
         {
@@ -105,24 +130,32 @@ namespace Drive
         }
 
         /// <summary>
-        /// Clicks a button and answers the message box it shows; returns whether one was shown.
+        /// Clicks a button and answers the message box it shows, once the condition holds while
+        /// the box is up (or at once without one); returns whether a box was shown and the
+        /// condition held.
         /// </summary>
-        public bool ClickAndAnswer(string name, DialogResult answer)
+        public bool ClickAndAnswer(string name, DialogResult answer, Func<bool> whileShown = null)
         {
-            bool shown = false;
-            Timer answerer = new Timer { Interval = 100 };
+            bool answered = false;
+            Stopwatch watch = new Stopwatch();
+            Timer answerer = new Timer { Interval = 50 };
             answerer.Tick += (sender, e) =>
             {
                 foreach (Form box in Application.OpenForms.Cast<Form>().Where(f => f != Form).ToList())
                 {
-                    shown = true;
-                    box.DialogResult = answer;
+                    watch.Start();
+                    bool held = whileShown == null || whileShown();
+                    if (held || watch.ElapsedMilliseconds > 5000)
+                    {
+                        answered = held;
+                        box.DialogResult = answer;
+                    }
                 }
             };
             answerer.Start();
             Click(name);
             answerer.Dispose();
-            return shown;
+            return answered;
         }
 
         public void Dispose()
