@@ -87,10 +87,7 @@ namespace Tests
             using (Part part = Start("slot1=87055", "slot1.di=0x01"))
             {
                 part.Click("btnAutoScanDI");
-                Assert.True(part.Until(() => part.Red("panelDI0")));
-                Assert.True(part.ClickAndAnswer("btnExit", DialogResult.No, () => !part.Red("panelDI0")));
-                Assert.True(part.Form.Visible);
-                Assert.True(part.Until(() => part.Red("panelDI0")));
+                Assert.True(part.ExitAnsweringNoWhileScanning("btnExit", "panelDI0"));
             }
         }
     }

@@ -71,9 +71,13 @@ namespace Drive
             Application.DoEvents();
         }
 
+        /// <summary>Clicks a check box, as a user does, until it shows the value.</summary>
         public void Check(string name, bool value)
         {
-            Get<CheckBox>(name).Checked = value;
+            CheckBox box = Get<CheckBox>(name);
+            MethodInfo click = typeof(CheckBox).GetMethod("OnClick", BindingFlags.Instance | BindingFlags.NonPublic);
+            while (box.Checked != value)
+                click.Invoke(box, new object[] { EventArgs.Empty });
             Application.DoEvents();
         }
 
@@ -156,6 +160,19 @@ namespace Drive
             Click(name);
             answerer.Dispose();
             return answered;
+        }
+
+        /// <summary>
+        /// With a running scan that lights the lamp: clicks Exit, waits while the question is up
+        /// until the lamp goes dark (the port is closed then), answers No, and waits until the
+        /// lamp lights again on the reopened port; returns whether all of that happened.
+        /// </summary>
+        public bool ExitAnsweringNoWhileScanning(string exit, string lamp)
+        {
+            return Until(() => Red(lamp))
+                && ClickAndAnswer(exit, DialogResult.No, () => !Red(lamp))
+                && Form.Visible
+                && Until(() => Red(lamp));
         }
 
         public void Dispose()

@@ -98,11 +98,7 @@ Public Class Demo007Tests
     Public Sub ExitClosesThePortWhileAskingAndNoReopensIt()
         Using part = Start("slot1=87055", "slot1.di=0x01")
             part.Click("btnAutoScanDI")
-            Assert.True(part.Until(Function() part.Red("panelDI0")))
-            ' While the question is up the port is closed: the polled read fails and reads 0.
-            Assert.True(part.ClickAndAnswer("btnExit", DialogResult.No, Function() Not part.Red("panelDI0")))
-            Assert.True(part.Form.Visible)
-            Assert.True(part.Until(Function() part.Red("panelDI0")))
+            Assert.True(part.ExitAnsweringNoWhileScanning("btnExit", "panelDI0"))
         End Using
     End Sub
 End Class
