@@ -331,14 +331,15 @@ namespace Wincon
 
             public static int ReadFreqConfiguration(int slot, out short autoTT, out short autoVV, out short lowTT, out short lowVV, out short highTT, out short highVV)
             {
-                double[] config = Holds(slot, "8080") ? Rack.Numbers(Place(slot) + ".freqconfig", 6) : new double[6];
+                bool found = Holds(slot, "8080");
+                double[] config = found ? Rack.Numbers(Place(slot) + ".freqconfig", 6) : new double[6];
                 autoTT = (short)config[0];
                 autoVV = (short)config[1];
                 lowTT = (short)config[2];
                 lowVV = (short)config[3];
                 highTT = (short)config[4];
                 highVV = (short)config[5];
-                return Holds(slot, "8080") ? Rack.Ok : Rack.TimeOut;
+                return found ? Rack.Ok : Rack.TimeOut;
             }
         }
 

@@ -119,8 +119,8 @@ namespace Tests
         {
             using (Part part = Start("slot1=8024", "slot2=8017H"))
             {
-                part.Pick("comboSlot24", "1");
-                part.Pick("comboSlot17", "2");
+                Assert.True(part.Get<Button>("button1").Enabled);
+                Assert.True(part.Get<Button>("button2").Enabled);
                 part.SetRack("slot1.ao", "1,2,3,4");
                 part.Click("button1");
                 Assert.Equal("0,0,0,0", part.Rack("slot1.ao"));
