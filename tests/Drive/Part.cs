@@ -3,7 +3,6 @@ using System.Diagnostics;
 using System.IO;
 using System.Linq;
 using System.Reflection;
-using System.Runtime.InteropServices;
 using System.Windows.Forms;
 
 namespace Drive
@@ -17,37 +16,13 @@ namespace Drive
         public readonly Form Form;
         public readonly string RackPath;
 
-        [DllImport("libX11")]
-        static extern IntPtr XOpenDisplay(IntPtr name);
-
-        [DllImport("libX11")]
-        static extern int XCloseDisplay(IntPtr display);
-
-        /// <summary>
-        /// Windows Forms under Mono tries the display once for the whole process, and under Xvfb a
-        /// run now and then failed on that first try: wait until the display answers.
-        /// </summary>
-        static Part()
-        {
-            for (int tries = 0; tries < 50; tries++)
-            {
-                IntPtr display = XOpenDisplay(IntPtr.Zero);
-                if (display != IntPtr.Zero)
-                {
-                    XCloseDisplay(display);
-                    return;
-                }
-                System.Threading.Thread.Sleep(200);
-            }
-        }
-
         public Part(string assembly, params string[] rack)
         {
+            Type type = Assembly.Load(assembly).GetTypes().Single(t => t.Name == "Form1");
+            Form = (Form)Activator.CreateInstance(type);
             RackPath = Path.GetTempFileName();
             File.WriteAllLines(RackPath, rack);
             Environment.SetEnvironmentVariable("IO_RACK", RackPath);
-            Type type = Assembly.Load(assembly).GetTypes().Single(t => t.Name == "Form1");
-            Form = (Form)Activator.CreateInstance(type);
             Form.Show();
             Application.DoEvents();
         }
@@ -134,9 +109,9 @@ namespace Drive
         }
 
         /// <summary>
-        /// Clicks a button and answers the message box it shows, once the condition holds while
-        /// the box is up (or at once without one); returns whether a box was shown and the
-        /// condition held.
+        /// Clicks a button, and in the message box it shows clicks the answer's button once the
+        /// condition holds while the box is up (or at once without one); returns whether a box
+        /// was shown and the condition held.
         /// </summary>
         public bool ClickAndAnswer(string name, DialogResult answer, Func<bool> whileShown = null)
         {
@@ -147,12 +122,15 @@ namespace Drive
             {
                 foreach (Form box in Application.OpenForms.Cast<Form>().Where(f => f != Form).ToList())
                 {
+                    Button button = box.Controls.OfType<Button>().FirstOrDefault(b => b.Text.Replace("&", "") == answer.ToString());
+                    if (button == null || !button.CanSelect)
+                        continue;
                     watch.Start();
                     bool held = whileShown == null || whileShown();
                     if (held || watch.ElapsedMilliseconds > 5000)
                     {
                         answered = held;
-                        box.DialogResult = answer;
+                        button.PerformClick();
                     }
                 }
             };
