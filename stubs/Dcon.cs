@@ -41,7 +41,7 @@ namespace DCONCE
             bits = 0;
             int error = Reach(port, place);
             if (error == Rack.Ok)
-                bits = (ulong)Rack.Number(place + ".di") & mask;
+                bits = Rack.Bits(place + ".di", mask);
             return error;
         }
 
@@ -139,12 +139,9 @@ namespace DCONCE
             {
                 string place = Place(port, address);
                 int error = Reach(port, place);
-                if (error != Rack.Ok)
-                    return error;
-                double[] inputs = Rack.Numbers(place + ".ai", 8);
-                for (int channel = 0; channel < 8 && channel < data.Length; channel++)
-                    data[channel] = (float)inputs[channel];
-                return Rack.Ok;
+                if (error == Rack.Ok)
+                    Rack.FillChannels(place + ".ai", data);
+                return error;
             }
         }
 

@@ -86,6 +86,20 @@ namespace Device
             return Numbers(key, index + 1)[index];
         }
 
+        /// <summary>The bits of a number under a mask.</summary>
+        public static ulong Bits(string key, ulong mask)
+        {
+            return (ulong)Number(key) & mask;
+        }
+
+        /// <summary>Fills the eight channels of data (or fewer, as data holds) from a list.</summary>
+        public static void FillChannels(string key, float[] data)
+        {
+            double[] values = Numbers(key, 8);
+            for (int channel = 0; channel < 8 && channel < data.Length; channel++)
+                data[channel] = (float)values[channel];
+        }
+
         /// <summary>Writes one item of a list, filling the items before it with 0.</summary>
         public static void SetItem(string key, int index, string value)
         {

@@ -37,7 +37,7 @@ namespace Wincon
 
         static uint ReadDI(int slot, uint mask)
         {
-            return Present(slot) ? (uint)((ulong)Rack.Number(Place(slot) + ".di") & mask) : 0;
+            return Present(slot) ? (uint)Rack.Bits(Place(slot) + ".di", mask) : 0;
         }
 
         static int WriteDO(int slot, uint value)
@@ -195,7 +195,7 @@ namespace Wincon
                 data = 0;
                 ushort error = I87K(slot);
                 if (error == Rack.Ok)
-                    data = (byte)((ulong)Rack.Number(Place(slot) + ".di") & 0xFF);
+                    data = (byte)Rack.Bits(Place(slot) + ".di", 0xFF);
                 return error;
             }
         }
@@ -217,12 +217,9 @@ namespace Wincon
             public static ushort AnalogIn_All(int slot, byte mode, float[] data)
             {
                 ushort error = I87K(slot);
-                if (error != Rack.Ok)
-                    return error;
-                double[] inputs = Rack.Numbers(Place(slot) + ".ai", 8);
-                for (int channel = 0; channel < 8 && channel < data.Length; channel++)
-                    data[channel] = (float)inputs[channel];
-                return Rack.Ok;
+                if (error == Rack.Ok)
+                    Rack.FillChannels(Place(slot) + ".ai", data);
+                return error;
             }
         }
 
