@@ -686,14 +686,16 @@ namespace Demo
 
 		private void btnAO_Click(object sender, System.EventArgs e)
 		{
-			float a = (float)System.Convert.ToDouble(AO0.Text);
-			Wcon.i8024.VoltageOut(slot24,0,a); 
-			float b = (float)System.Convert.ToDouble(AO1.Text);
-			Wcon.i8024.VoltageOut(slot24,1,b); 
-			float c = (float)System.Convert.ToDouble(AO2.Text);
-			Wcon.i8024.VoltageOut(slot24,2,c); 
-			float d = (float)System.Convert.ToDouble(AO3.Text);
-			Wcon.i8024.VoltageOut(slot24,3,d); 
+			// A box that holds no number, such as one cleared to type anew, leaves its channel as it is.
+			double a, b, c, d;
+			if (System.Double.TryParse(AO0.Text, out a))
+				Wcon.i8024.VoltageOut(slot24,0,(float)a); 
+			if (System.Double.TryParse(AO1.Text, out b))
+				Wcon.i8024.VoltageOut(slot24,1,(float)b); 
+			if (System.Double.TryParse(AO2.Text, out c))
+				Wcon.i8024.VoltageOut(slot24,2,(float)c); 
+			if (System.Double.TryParse(AO3.Text, out d))
+				Wcon.i8024.VoltageOut(slot24,3,(float)d); 
 		}//btnAO_Click
 
 		/// <summary>
@@ -842,7 +844,15 @@ namespace Demo
 		{
 			timer2.Enabled = true;
 			i=0;
+			System.Array.Clear(exdata, 0, exdata.Length);
 			button3.Enabled = false;
+		}
+
+		/// <summary>The number in an output box, or NaN, which no reading is out of range of.</summary>
+		private static float Output(TextBox box)
+		{
+			double value;
+			return System.Double.TryParse(box.Text, out value) ? (float)value : float.NaN;
 		}
 
 		/// <summary>
@@ -883,25 +893,26 @@ namespace Demo
 				// Input channels 0, 2, 4 and 6 are checked against outputs 0 to 3 with a tolerance
 				// of ±1. For example, with AO0 = 2, a reading of 3.2 is out of range but 2.9 is
 				// not. Because of the else-if chain, at most one channel per sample is recorded,
-				// and an earlier channel takes precedence.
-				if (data[i,0] > (float)System.Convert.ToDouble(AO0.Text)+1 || data[i,0] <(float)System.Convert.ToDouble(AO0.Text)-1)
+				// and an earlier channel takes precedence. An output box that holds no number checks
+				// nothing.
+				if (data[i,0] > Output(AO0)+1 || data[i,0] < Output(AO0)-1)
 				{
 					// The stored value is the reading plus 1. A reading of 3.2 is stored as 4.2,
 					// and slots with no recorded value stay 0.
 					exdata[i,0] = data[i,0]+1;
 				}
 				else
-				if (data[i,2] > (float)System.Convert.ToDouble(AO1.Text)+1 || data[i,2] <(float)System.Convert.ToDouble(AO1.Text)-1)
+				if (data[i,2] > Output(AO1)+1 || data[i,2] < Output(AO1)-1)
 				{
 					exdata[i,2] = data[i,2]+1;
 				}
 				else
-				if (data[i,4] > (float)System.Convert.ToDouble(AO2.Text)+1 || data[i,4] <(float)System.Convert.ToDouble(AO2.Text)-1)
+				if (data[i,4] > Output(AO2)+1 || data[i,4] < Output(AO2)-1)
 				{
 					exdata[i,4] = data[i,4]+1;
 				}
 				else
-				if (data[i,6] > (float)System.Convert.ToDouble(AO3.Text)+1 || data[i,6] <(float)System.Convert.ToDouble(AO3.Text)-1)
+				if (data[i,6] > Output(AO3)+1 || data[i,6] < Output(AO3)-1)
 				{
 					exdata[i,6] = data[i,6]+1;
 				}

@@ -72,8 +72,12 @@ Public Class Form1
        End Select
    End Sub
    Private Sub textBoxTimeOut_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles textBoxTimeOut.TextChanged
-       ' The value must fit UInt16, 0 to 65535; empty text throws.
-       Me.timeout = Convert.ToUInt16(Me.textBoxTimeOut.Text)
+       ' The value must fit UInt16, 0 to 65535; other text, such as an empty box, keeps the
+       ' previous timeout.
+       Dim value As UInt16
+       If UInt16.TryParse(Me.textBoxTimeOut.Text, value) Then
+           Me.timeout = value
+       End If
    End Sub
    Private Sub checkBoxCheckSum_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkBoxCheckSum.CheckStateChanged
        ' Only Checked enables the checksum; Indeterminate sends 0.
@@ -85,10 +89,13 @@ Public Class Form1
    End Sub
    Private Sub buttonAO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buttonAO.Click
        Dim aout As Single
-       ' The Double is narrowed to Single on assignment; non-numeric text throws before anything
-       ' is sent.
-       aout = Convert.ToDouble(Me.textBoxAO.Text)
-       Dcon.i7021.AnalogOut(Me.port,address_7021,aout,checksum,timeout)
+       ' The Double is narrowed to Single on assignment; text that is no number, such as an empty
+       ' box, sends nothing.
+       Dim value As Double
+       If Double.TryParse(Me.textBoxAO.Text, value) Then
+           aout = value
+           Dcon.i7021.AnalogOut(Me.port,address_7021,aout,checksum,timeout)
+       End If
    End Sub
    Private Sub buttonDI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles buttonDI.Click
        Dim DIV As Byte
@@ -171,17 +178,25 @@ Public Class Form1
        Dcon.UART.Open_Com(Me.port,Me.baudrate,Me.databit,Me.parity,Me.stopbit)
    End Sub
    ''' <summary>
-   ''' An empty box or a value above 255 makes Convert.ToByte throw, so the address must stay
-   ''' within 0 to 255.
+   ''' An address is 0 to 255; an empty box or other text keeps the previous address.
    ''' </summary>
    Private Sub textBox7012_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles textBox7012.TextChanged
-       Me.address_7012 = Convert.ToByte(Me.textBox7012.Text)
+       Dim value As Byte
+       If Byte.TryParse(Me.textBox7012.Text, value) Then
+           Me.address_7012 = value
+       End If
    End Sub
    Private Sub textBox7021_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles textBox7021.TextChanged
-       Me.address_7021 = Convert.ToByte(Me.textBox7021.Text)
+       Dim value As Byte
+       If Byte.TryParse(Me.textBox7021.Text, value) Then
+           Me.address_7021 = value
+       End If
    End Sub
    Private Sub textBox7060_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles textBox7060.TextChanged
-       Me.address_7060 = Convert.ToByte(Me.textBox7060.Text)
+       Dim value As Byte
+       If Byte.TryParse(Me.textBox7060.Text, value) Then
+           Me.address_7060 = value
+       End If
    End Sub
    ''' <summary>
    ''' The track bar is at its default 0 to 10 range, so the output moves in whole steps that match
@@ -201,14 +216,18 @@ Public Class Form1
    ''' The port is released before the prompt and opened again after it with the current settings.
    ''' </summary>
    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
+       ' The auto scan stops while the port is closed for the question.
+       Dim scanning As Boolean = Me.timer1.Enabled
+       Me.timer1.Enabled = False
        Dcon.UART.Close_Com(Me.port)
        Dim response As Microsoft.VisualBasic.MsgBoxResult
        response = MsgBox("Do you want to Close Demo?",MsgBoxStyle.YesNo,"Demo")
        If response = MsgBoxResult.No Then
            ' Cancel keeps the form open; answering Yes lets the close proceed.
            e.Cancel = True
+           Dcon.UART.Open_Com(Me.port,Me.baudrate,Me.databit,Me.parity,Me.stopbit)
+           Me.timer1.Enabled = scanning
        End If
-       Dcon.UART.Open_Com(Me.port,Me.baudrate,Me.databit,Me.parity,Me.stopbit)
    End Sub
    Private Sub checkBoxDO0_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkBoxDO0.CheckStateChanged
        ' Only Unchecked sends 0, so an Indeterminate box counts as on.

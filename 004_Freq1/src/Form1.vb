@@ -52,9 +52,11 @@ Public Class Form1
 
     Private Sub buttonSetMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonSetMode.Click
         ' Parsed as decimal, while buttonReadMode shows modes in hex, so entering 10 reads back as
-        ' A. Empty or non-numeric text throws FormatException, and values outside -32768 to 32767
-        ' throw OverflowException.
-        Dim i As Short = Convert.ToInt16(textBoxMode.Text)
+        ' A. Empty or non-numeric text, or values outside -32768 to 32767, set nothing.
+        Dim i As Short
+        If Not Short.TryParse(textBoxMode.Text, i) Then
+            Exit Sub
+        End If
 
         'call Wcon.i8080.SetChannelMode() API to set input mode for CH A0
         Wcon.i8080.SetChannelMode(slot, chA0, i)
@@ -147,14 +149,14 @@ Public Class Form1
     End Sub
 
     Private Sub button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button2.Click
-        ' Each field is parsed and stored before the next, so a bad entry throws after earlier
-        ' fields have changed and before SetFreqConfiguration is called.
-        AutoTT = Convert.ToInt16(textBoxAutoTT.Text)
-        AutoVV = Convert.ToInt16(textBoxAutoVV.Text)
-        LowTT = Convert.ToInt16(textBoxLowTT.Text)
-        LowVV = Convert.ToInt16(textBoxLowVV.Text)
-        HighTT = Convert.ToInt16(textBoxHighTT.Text)
-        HighVV = Convert.ToInt16(textBoxHighVV.Text)
+        ' Each field is parsed and stored before the next, so a bad entry, such as an empty box,
+        ' stops after earlier fields have changed and before SetFreqConfiguration is called.
+        If Not Short.TryParse(textBoxAutoTT.Text, AutoTT) Then Exit Sub
+        If Not Short.TryParse(textBoxAutoVV.Text, AutoVV) Then Exit Sub
+        If Not Short.TryParse(textBoxLowTT.Text, LowTT) Then Exit Sub
+        If Not Short.TryParse(textBoxLowVV.Text, LowVV) Then Exit Sub
+        If Not Short.TryParse(textBoxHighTT.Text, HighTT) Then Exit Sub
+        If Not Short.TryParse(textBoxHighVV.Text, HighVV) Then Exit Sub
         'call Wincon.i8080.SetFreqConfiguration() API to set requency configration parameters
         Wcon.i8080.SetFreqConfiguration(slot, AutoTT, AutoVV, LowTT, LowVV, HighTT, HighVV)
     End Sub

@@ -261,17 +261,26 @@ Public Class Form1
 
     Private Sub buttonAO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAO.Click
         Dim aodata(4) As Single
-        ' Each channel is parsed and written in turn. Non-numeric text throws, but only after the
-        ' earlier channels have already been written. Each value is narrowed from Double to
+        ' Each channel is parsed and written in turn. A box that holds no number, such as one
+        ' cleared to type anew, leaves its channel as it is. Each value is narrowed from Double to
         ' Single.
-        aodata(0) = Convert.ToDouble(textBoxAO0.Text)
-        i87024.AnalogOut(port, addr_87024, 0, aodata(0), checksum, timeout)
-        aodata(1) = Convert.ToDouble(textBoxAO1.Text)
-        i87024.AnalogOut(port, addr_87024, 1, aodata(1), checksum, timeout)
-        aodata(2) = Convert.ToDouble(textBoxAO2.Text)
-        i87024.AnalogOut(port, addr_87024, 2, aodata(2), checksum, timeout)
-        aodata(3) = Convert.ToDouble(textBoxAO3.Text)
-        i87024.AnalogOut(port, addr_87024, 3, aodata(3), checksum, timeout)
+        Dim value As Double
+        If Double.TryParse(textBoxAO0.Text, value) Then
+            aodata(0) = value
+            i87024.AnalogOut(port, addr_87024, 0, aodata(0), checksum, timeout)
+        End If
+        If Double.TryParse(textBoxAO1.Text, value) Then
+            aodata(1) = value
+            i87024.AnalogOut(port, addr_87024, 1, aodata(1), checksum, timeout)
+        End If
+        If Double.TryParse(textBoxAO2.Text, value) Then
+            aodata(2) = value
+            i87024.AnalogOut(port, addr_87024, 2, aodata(2), checksum, timeout)
+        End If
+        If Double.TryParse(textBoxAO3.Text, value) Then
+            aodata(3) = value
+            i87024.AnalogOut(port, addr_87024, 3, aodata(3), checksum, timeout)
+        End If
     End Sub
 
     Private Sub buttonAI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAI.Click
@@ -378,11 +387,15 @@ Public Class Form1
     ''' </summary>
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Dim result As MsgBoxResult
+        ' The auto scan stops while the port is closed for the question.
+        Dim scanning As Boolean = timer1.Enabled
+        timer1.Enabled = False
         UART.Close_Com(port)
         result = MsgBox("Do you want to Close Demo?", MsgBoxStyle.YesNo, "Demo")
         If (result = MsgBoxResult.No) Then
             e.Cancel = True
+            UART.Open_Com(port, baudrate, databit, parity, stopbit)
+            timer1.Enabled = scanning
         End If
-        UART.Open_Com(port, baudrate, databit, parity, stopbit)
     End Sub
 End Class

@@ -31,13 +31,19 @@ Public Class Form1
 
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Dim res As MsgBoxResult
+        ' The auto scans stop while the port is closed for the question.
+        Dim scanDI As Boolean = Timer1.Enabled, scanAI As Boolean = Timer2.Enabled
+        Timer1.Enabled = False
+        Timer2.Enabled = False
         Wcon.i87K_Close_COM()
         ' Answering No sets Cancel, so the form stays open.
         res = MsgBox("Do you want to Close Demo?", MsgBoxStyle.YesNo, "Demo")
         If res = MsgBoxResult.No Then
             e.Cancel = True
+            Wcon.i87K_Open_COM()
+            Timer1.Enabled = scanDI
+            Timer2.Enabled = scanAI
         End If
-        Wcon.i87K_Open_COM()
     End Sub
 
 
@@ -250,19 +256,24 @@ Public Class Form1
     Private Sub btnAO_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAO.Click
         Dim Fao87024 As Double
 
-        Fao87024 = Convert.ToDouble(AO0.Text)
-        ' The Double is narrowed to Single for the call, and the channel index goes in as a Byte
-        ' from 0 to 3.
-        Wcon.i87024.AnalogOut(slot87024, CType(0, System.Byte), CType(Fao87024, Single))
+        ' A box that holds no number, such as one cleared to type anew, leaves its channel as it is.
+        If Double.TryParse(AO0.Text, Fao87024) Then
+            ' The Double is narrowed to Single for the call, and the channel index goes in as a Byte
+            ' from 0 to 3.
+            Wcon.i87024.AnalogOut(slot87024, CType(0, System.Byte), CType(Fao87024, Single))
+        End If
 
-        Fao87024 = Convert.ToDouble(AO1.Text)
-        Wcon.i87024.AnalogOut(slot87024, CType(1, System.Byte), CType(Fao87024, Single))
+        If Double.TryParse(AO1.Text, Fao87024) Then
+            Wcon.i87024.AnalogOut(slot87024, CType(1, System.Byte), CType(Fao87024, Single))
+        End If
 
-        Fao87024 = Convert.ToDouble(AO2.Text)
-        Wcon.i87024.AnalogOut(slot87024, CType(2, System.Byte), CType(Fao87024, Single))
+        If Double.TryParse(AO2.Text, Fao87024) Then
+            Wcon.i87024.AnalogOut(slot87024, CType(2, System.Byte), CType(Fao87024, Single))
+        End If
 
-        Fao87024 = Convert.ToDouble(AO3.Text)
-        Wcon.i87024.AnalogOut(slot87024, CType(3, System.Byte), CType(Fao87024, Single))
+        If Double.TryParse(AO3.Text, Fao87024) Then
+            Wcon.i87024.AnalogOut(slot87024, CType(3, System.Byte), CType(Fao87024, Single))
+        End If
     End Sub
 
     Private Sub btnManualAI_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnManualAI.Click

@@ -658,25 +658,27 @@ namespace Demo
         }
 
         /// <summary>
-        /// Closing shuts the serial link before asking, then always reopens it, whatever the
-        /// answer. If the user says No, the form stays up with the port open again. If the user
-        /// says Yes, the port is left open as the process exits, so a later run can open it without
-        /// failing.
+        /// Closing shuts the serial link and stops the auto scans before asking. If the user says
+        /// No, the form stays up with the port open again and the scans as they were. If the user
+        /// says Yes, the port stays closed as the process exits.
         /// </summary>
         private void Form1_Closing(object sender, System.ComponentModel.CancelEventArgs e)
         {
+            bool scanDI = timer1.Enabled, scanAI = timer2.Enabled;
+            timer1.Enabled = false;
+            timer2.Enabled = false;
             //Close COM port after test
             Wcon.i87K_Close_COM();       
 
-            // The port is already closed while this dialog is up, so a timer tick that fires now
-            // would talk to a closed link.
             if (MessageBox.Show("Do you want to Close the System?", "Exit", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button1) == DialogResult.No)
             {
-                // Setting Cancel keeps the form open; the reopen below still runs on both paths.
+                // Setting Cancel keeps the form open.
                 e.Cancel = true;
+                //open COM port again
+                Wcon.i87K_Open_COM();
+                timer1.Enabled = scanDI;
+                timer2.Enabled = scanAI;
             }
-            //open COM port again, priview that recall the program will not Open COM port fail
-            Wcon.i87K_Open_COM();
         }
 
         private void btnExit_Click(object sender, System.EventArgs e)
@@ -764,18 +766,20 @@ namespace Demo
 
         private void btnAO_Click(object sender, System.EventArgs e)
         {
-            float ao0 = (float)(Convert.ToDouble(AO0.Text));
+            // A box that holds no number, such as one cleared to type anew, leaves its channel as it is.
+            double ao0, ao1, ao2, ao3;
             // The second argument is the channel number, 0 to 3.
-            Wcon.i87024.AnalogOut(slot87024, (Byte)0, ao0);
+            if (Double.TryParse(AO0.Text, out ao0))
+                Wcon.i87024.AnalogOut(slot87024, (Byte)0, (float)ao0);
 
-            float ao1 = (float)(Convert.ToDouble(AO1.Text));
-            Wcon.i87024.AnalogOut(slot87024, (Byte)1, ao1);
+            if (Double.TryParse(AO1.Text, out ao1))
+                Wcon.i87024.AnalogOut(slot87024, (Byte)1, (float)ao1);
 
-            float ao2 = (float)(Convert.ToDouble(AO2.Text));
-            Wcon.i87024.AnalogOut(slot87024, (Byte)2, ao2);
+            if (Double.TryParse(AO2.Text, out ao2))
+                Wcon.i87024.AnalogOut(slot87024, (Byte)2, (float)ao2);
 
-            float ao3 = (float)(Convert.ToDouble(AO3.Text));
-            Wcon.i87024.AnalogOut(slot87024, (Byte)3, ao3);          
+            if (Double.TryParse(AO3.Text, out ao3))
+                Wcon.i87024.AnalogOut(slot87024, (Byte)3, (float)ao3);          
 
         }
 

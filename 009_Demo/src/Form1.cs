@@ -632,12 +632,14 @@ namespace Demo
 		}
 
 		/// <summary>
-		/// Runs on every keystroke. Empty or non-numeric text makes Convert.ToUInt16 throw, and so
-		/// does a value above 65535.
+		/// Runs on every keystroke. Empty or non-numeric text, or a value above 65535, keeps the
+		/// previous timeout.
 		/// </summary>
 		private void textBox1_TextChanged(object sender, System.EventArgs e)
 		{
-			timeout = Convert.ToUInt16(textBoxTimeOut.Text);
+			ushort value;
+			if (UInt16.TryParse(textBoxTimeOut.Text, out value))
+				timeout = value;
 		}
 
 		private void checkBoxCheckSum_Click(object sender, System.EventArgs e)
@@ -687,8 +689,10 @@ namespace Demo
 
 			private void buttonAO_Click(object sender, System.EventArgs e)
 			{
-				float fvalue = (float) Convert.ToDouble(textBoxAO.Text);
-				DCONCE.Dcon.i7021.AnalogOut(port, address_7021, fvalue, checksum, timeout);
+				// Text that is no number, such as an empty box, sends nothing.
+				double fvalue;
+				if (Double.TryParse(textBoxAO.Text, out fvalue))
+					DCONCE.Dcon.i7021.AnalogOut(port, address_7021, (float) fvalue, checksum, timeout);
 			}
 
 		#endregion
@@ -796,6 +800,9 @@ namespace Demo
 
 		private void Form1_Closing(object sender, System.ComponentModel.CancelEventArgs e)
 		{
+			// The auto scan stops while the port is closed for the question.
+			bool scanning = timer1.Enabled;
+			timer1.Enabled = false;
 			DCONCE.Dcon.UART.Close_Com(port);
 			if( MessageBox.Show("Do you want to Close the System?", "Exit", 
 				MessageBoxButtons.YesNo, MessageBoxIcon.Asterisk, 
@@ -803,8 +810,9 @@ namespace Demo
 			{
 				// Cancelling keeps the form open.
 				e.Cancel = true;
+				DCONCE.Dcon.UART.Open_Com(port, baudrate, databit, parity, stop);
+				timer1.Enabled = scanning;
 			}
-			DCONCE.Dcon.UART.Open_Com(port, baudrate, databit, parity, stop);
 		}
 		
 		#endregion
@@ -812,22 +820,28 @@ namespace Demo
 		#region Change address
 
 		/// <summary>
-		/// Convert.ToByte accepts only 0 to 255. Empty text, which occurs while retyping, throws.
-		/// The same applies to the other two address boxes.
+		/// An address is 0 to 255. Other text, such as the empty box while retyping, keeps the
+		/// previous address. The same applies to the other two address boxes.
 		/// </summary>
 		private void textBox7060_TextChanged(object sender, System.EventArgs e)
 		{
-			address_7060 = Convert.ToByte(textBox7060.Text);
+			byte value;
+			if (Byte.TryParse(textBox7060.Text, out value))
+				address_7060 = value;
 		}
 
 		private void textBox7021_TextChanged(object sender, System.EventArgs e)
 		{
-			address_7021 = Convert.ToByte(textBox7021.Text);
+			byte value;
+			if (Byte.TryParse(textBox7021.Text, out value))
+				address_7021 = value;
 		}
 
 		private void textBox7012_TextChanged(object sender, System.EventArgs e)
 		{
-			address_7012 = Convert.ToByte(textBox7012.Text);
+			byte value;
+			if (Byte.TryParse(textBox7012.Text, out value))
+				address_7012 = value;
 		}
 
 

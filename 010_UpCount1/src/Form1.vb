@@ -46,8 +46,11 @@ Public Class Form1
 
 
 	Private Sub buttonSetMode_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonSetMode.Click
-		' Throws if the text is empty, not a number, or outside the Short range.
-		Dim mode As Short = Convert.ToInt16(Me.textBoxMode.Text)
+		' Sets nothing if the text is empty, not a number, or outside the Short range.
+		Dim mode As Short
+		If Not Short.TryParse(Me.textBoxMode.Text, mode) Then
+			Exit Sub
+		End If
 
 		Wcon.i8080.SetChannelMode(slot, chA0, mode)
 		Wcon.i8080.SetChannelMode(slot, chB3, mode)

@@ -81,10 +81,13 @@ Partial Public Class Form1
         Dim format As Byte
         Dim typeCode As Byte
 
-        ' Both boxes are parsed as hex, so "1A" gives 26. Non-hex text or values above FF throw
-        ' before the module is written.
-        typeCode = Convert.ToByte(textBoxTypeCode.Text, &H10)
-        format = Convert.ToByte(textBoxFormat.Text, &H10)
+        ' Both boxes are parsed as hex, so "1A" gives 26. An empty box, non-hex text or values
+        ' above FF leave the module as it is.
+        If Not Byte.TryParse(textBoxTypeCode.Text, Globalization.NumberStyles.HexNumber, Nothing, typeCode) _
+            OrElse Not Byte.TryParse(textBoxFormat.Text, Globalization.NumberStyles.HexNumber, Nothing, format) Then
+            textBoxSetErrorCode.Text = ""
+            Exit Sub
+        End If
         errorCode = Wcon.i87K_SetModuleConfig(slot, typeCode, format)
 
         textBoxSetErrorCode.Text = errorCode.ToString

@@ -101,15 +101,20 @@ Public Class Form1
 
     Private Sub textBoxTimeOut_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxTimeOut.TextChanged
         ' The text must parse as a whole number from 0 to 65535. An empty box or other text
-        ' throws, so clearing the box before typing raises an exception.
-        timeout = Convert.ToUInt16(textBoxTimeOut.Text)
+        ' keeps the previous timeout.
+        Dim value As UInt16
+        If UInt16.TryParse(textBoxTimeOut.Text, value) Then
+            timeout = value
+        End If
     End Sub
 
     Private Sub comboBoxNetID_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBoxNetID.SelectedIndexChanged
         ' The list holds "0" to "255" in order, so the index equals the number shown; for example,
         ' index 5 is "5". The last item is an empty string at index 256, which does not fit in a
-        ' Byte.
-        NetID = comboBoxNetID.SelectedIndex
+        ' Byte and keeps the previous id.
+        If comboBoxNetID.SelectedIndex <= Byte.MaxValue Then
+            NetID = comboBoxNetID.SelectedIndex
+        End If
     End Sub
 
     Private Sub checkBoxCheckSum_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles checkBoxCheckSum.CheckStateChanged
@@ -356,16 +361,25 @@ Public Class Form1
     Private Sub buttonAO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAO.Click
         ' The array has five elements, but only indexes 0 to 3 are used.
         Dim ao_data(4) As Single
-        ' The Double is narrowed to Single. Each channel is written right after its box is parsed,
-        ' so bad text in a later box throws after the earlier channels have already been written.
-        ao_data(0) = ToDouble(textBoxAO0.Text)
-        AnalogOut(port, NetID, slot_8024, 0, ao_data(0), checksum, timeout)
-        ao_data(1) = ToDouble(textBoxAO1.Text)
-        AnalogOut(port, NetID, slot_8024, 1, ao_data(1), checksum, timeout)
-        ao_data(2) = ToDouble(textBoxAO2.Text)
-        AnalogOut(port, NetID, slot_8024, 2, ao_data(2), checksum, timeout)
-        ao_data(3) = ToDouble(textBoxAO3.Text)
-        AnalogOut(port, NetID, slot_8024, 3, ao_data(3), checksum, timeout)
+        ' The Double is narrowed to Single. Each channel is written right after its box is parsed;
+        ' a box that holds no number, such as one cleared to type anew, leaves its channel as it is.
+        Dim value As Double
+        If Double.TryParse(textBoxAO0.Text, value) Then
+            ao_data(0) = value
+            AnalogOut(port, NetID, slot_8024, 0, ao_data(0), checksum, timeout)
+        End If
+        If Double.TryParse(textBoxAO1.Text, value) Then
+            ao_data(1) = value
+            AnalogOut(port, NetID, slot_8024, 1, ao_data(1), checksum, timeout)
+        End If
+        If Double.TryParse(textBoxAO2.Text, value) Then
+            ao_data(2) = value
+            AnalogOut(port, NetID, slot_8024, 2, ao_data(2), checksum, timeout)
+        End If
+        If Double.TryParse(textBoxAO3.Text, value) Then
+            ao_data(3) = value
+            AnalogOut(port, NetID, slot_8024, 3, ao_data(3), checksum, timeout)
+        End If
     End Sub
 
     Private Sub buttonAI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonAI.Click
@@ -510,37 +524,53 @@ Public Class Form1
     ''' cancels the close.
     ''' </summary>
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
+        ' The auto scan stops while the port is closed for the question.
+        Dim scanning As Boolean = timer1.Enabled
+        timer1.Enabled = False
         Close_Com(port)
         Dim result As MsgBoxResult = MsgBox("Do you want to Close Demo?", MsgBoxStyle.YesNo, "Demo")
         If result = MsgBoxResult.No Then
             e.Cancel = True
+            Open_Com(port, baudrate, databit, parity, stopbit)
+            timer1.Enabled = scanning
         End If
-        Open_Com(port, baudrate, databit, parity, stopbit)
     End Sub
 
     Private Sub buttonDO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles buttonDO.Click
         Dim do_data As UInt16
         ' The text is read as a decimal number from 0 to 65535 and sent as one 16-bit word. The DO
-        ' checkboxes are not updated to match.
-        do_data = Convert.ToUInt16(textBoxDO.Text)
-        DO_16(port, NetID, slot_8057, do_data, checksum, timeout)
+        ' checkboxes are not updated to match. Other text, such as an empty box, sends nothing.
+        If UInt16.TryParse(textBoxDO.Text, do_data) Then
+            DO_16(port, NetID, slot_8057, do_data, checksum, timeout)
+        End If
     End Sub
 
     Private Sub textBoxSlot1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxSlot1.TextChanged
-        ' Slot text must parse as 0 to 255. Otherwise the conversion throws and the previous slot
-        ' stays in use.
-        slot_8053 = Convert.ToByte(textBoxSlot1.Text)
+        ' Slot text must parse as 0 to 255. Otherwise the previous slot stays in use.
+        Dim value As Byte
+        If Byte.TryParse(textBoxSlot1.Text, value) Then
+            slot_8053 = value
+        End If
     End Sub
 
     Private Sub textBoxSlot2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxSlot2.TextChanged
-        slot_8057 = Convert.ToByte(textBoxSlot2.Text)
+        Dim value As Byte
+        If Byte.TryParse(textBoxSlot2.Text, value) Then
+            slot_8057 = value
+        End If
     End Sub
 
     Private Sub textBoxSlot3_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxSlot3.TextChanged
-        slot_8017 = Convert.ToByte(textBoxSlot3.Text)
+        Dim value As Byte
+        If Byte.TryParse(textBoxSlot3.Text, value) Then
+            slot_8017 = value
+        End If
     End Sub
 
     Private Sub textBoxSlot4_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles textBoxSlot4.TextChanged
-        slot_8024 = Convert.ToByte(textBoxSlot4.Text)
+        Dim value As Byte
+        If Byte.TryParse(textBoxSlot4.Text, value) Then
+            slot_8024 = value
+        End If
     End Sub
 End Class

@@ -72,6 +72,12 @@ namespace Tests
                 part.SetText("AO3", "4.25");
                 part.Click("btnAO");
                 Assert.Equal("1.5,-2,3,4.25", part.Rack("slot3.ao"));
+
+                // A box cleared to type anew leaves its channel as it is.
+                part.SetText("AO0", "");
+                part.SetText("AO1", "1");
+                part.Click("btnAO");
+                Assert.Equal("1.5,1,3,4.25", part.Rack("slot3.ao"));
             }
         }
 
@@ -141,12 +147,21 @@ namespace Tests
                 part.Click("button3");
                 Assert.False(part.Get<Button>("button3").Enabled);
                 Assert.True(part.Until(() => part.Get<Button>("button3").Enabled, 20000));
+                string[] rows = File.ReadAllLines("\\test.txt");
+                // Channel 0 reads 3.2 against AO0 = 2: out of tolerance, kept as reading + 1; channel
+                // 2 (2.5 against AO1 = 2) is within it, and the else-if chain stops at the first anyway.
+                Assert.Equal(100, rows.Count(row => row == "4.2  0  0  0  "));
+
+                // A second capture within tolerance records nothing, not the first one's values,
+                // and ends although an output box is cleared while it runs.
+                part.SetRack("slot2.ai", "2,0,2.5,0,0,0,0,0");
+                part.Click("button3");
+                part.SetText("AO1", "");
+                Assert.True(part.Until(() => part.Get<Button>("button3").Enabled, 20000));
             }
-            string[] rows = File.ReadAllLines("\\test.txt");
+            string[] again = File.ReadAllLines("\\test.txt");
             File.Delete("\\test.txt");
-            // Channel 0 reads 3.2 against AO0 = 2: out of tolerance, kept as reading + 1; channel 2
-            // (2.5 against AO1 = 2) is within it, and the else-if chain stops at the first anyway.
-            Assert.Equal(100, rows.Count(row => row == "4.2  0  0  0  "));
+            Assert.Equal(100, again.Count(row => row == "0  0  0  0  "));
         }
     }
 }

@@ -60,6 +60,12 @@ namespace Tests
                 part.SetText("AO2", "-1");
                 part.Click("btnAO");
                 Assert.Equal("2.5,0,-1,0", part.Rack("slot2.ao"));
+
+                // A box cleared to type anew leaves its channel as it is.
+                part.SetText("AO0", "");
+                part.SetText("AO1", "1");
+                part.Click("btnAO");
+                Assert.Equal("2.5,1,-1,0", part.Rack("slot2.ao"));
             }
         }
 
@@ -87,7 +93,7 @@ namespace Tests
             using (Part part = Start("slot1=87055", "slot1.di=0x01"))
             {
                 part.Click("btnAutoScanDI");
-                Assert.True(part.ExitAnsweringNoWhileScanning("btnExit", "panelDI0"));
+                Assert.True(part.ExitAnsweringNoWhileScanning("btnExit", "panelDI0", "slot1.di"));
             }
         }
     }

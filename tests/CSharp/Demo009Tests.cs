@@ -68,6 +68,9 @@ namespace Tests
                 part.SetText("textBoxAO", "1.25");
                 part.Click("buttonAO");
                 Assert.Equal("1.25", part.Rack("com2.3.ao"));
+                part.SetText("textBoxAO", "");
+                part.Click("buttonAO");
+                Assert.Equal("1.25", part.Rack("com2.3.ao"));
                 part.Get<TrackBar>("trackBar1").Value = 4;
                 Assert.Equal("4", part.Rack("com2.3.ao"));
             }
@@ -111,6 +114,11 @@ namespace Tests
                 part.SetText("textBoxTimeOut", "400");
                 part.Check("checkBoxDO3", true);
                 Assert.Equal("0x08", part.Rack("com2.3.do"));
+                // Clearing a box to type anew keeps the value in use.
+                part.SetText("textBox7060", "");
+                part.SetText("textBoxTimeOut", "");
+                part.Check("checkBoxDO2", true);
+                Assert.Equal("0x0C", part.Rack("com2.3.do"));
                 part.SetText("textBox7060", "9");
                 part.Check("checkBoxDO1", true);
                 Assert.Null(part.Rack("com2.9.do"));
@@ -125,7 +133,7 @@ namespace Tests
             {
                 part.Click("button1");
                 part.Click("buttonAutoScan");
-                Assert.True(part.ExitAnsweringNoWhileScanning("buttonExit", "panelDI0"));
+                Assert.True(part.ExitAnsweringNoWhileScanning("buttonExit", "panelDI0", "com2.2.di"));
             }
         }
     }

@@ -141,16 +141,16 @@ namespace Drive
         }
 
         /// <summary>
-        /// With a running scan that lights the lamp: clicks Exit, waits while the question is up
-        /// until the lamp goes dark (the port is closed then), answers No, and waits until the
-        /// lamp lights again on the reopened port; returns whether all of that happened.
+        /// With a running scan that lights the lamp from the input: clicks Exit, answers No, then
+        /// clears the input and waits until the lamp goes dark, the scan going on over the
+        /// reopened port; returns whether all of that happened.
         /// </summary>
-        public bool ExitAnsweringNoWhileScanning(string exit, string lamp)
+        public bool ExitAnsweringNoWhileScanning(string exit, string lamp, string input)
         {
-            return Until(() => Red(lamp))
-                && ClickAndAnswer(exit, DialogResult.No, () => !Red(lamp))
-                && Form.Visible
-                && Until(() => Red(lamp));
+            if (!Until(() => Red(lamp)) || !ClickAndAnswer(exit, DialogResult.No) || !Form.Visible)
+                return false;
+            SetRack(input, "0");
+            return Until(() => !Red(lamp));
         }
 
         public void Dispose()

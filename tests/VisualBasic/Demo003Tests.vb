@@ -65,6 +65,9 @@ Public Class Demo003Tests
             part.SetText("textBoxAO", "2.5")
             part.Click("buttonAO")
             Assert.Equal("2.5", part.Rack("com2.3.ao"))
+            part.SetText("textBoxAO", "")
+            part.Click("buttonAO")
+            Assert.Equal("2.5", part.Rack("com2.3.ao"))
             part.Get(Of TrackBar)("trackBar1").Value = 7
             Assert.Equal("7", part.Rack("com2.3.ao"))
             Assert.Equal("7", part.Text("textBoxAO"))
@@ -105,6 +108,12 @@ Public Class Demo003Tests
             part.SetText("textBoxAO", "3")
             part.Click("buttonAO")
             Assert.Equal("3", part.Rack("com2.1.ao"))
+            ' Clearing a box to type anew keeps the value in use.
+            part.SetText("textBox7021", "")
+            part.SetText("textBoxTimeOut", "")
+            part.SetText("textBoxAO", "4")
+            part.Click("buttonAO")
+            Assert.Equal("4", part.Rack("com2.1.ao"))
             part.SetText("textBox7021", "8")
             part.Click("buttonAO")
             Assert.Null(part.Rack("com2.8.ao"))
@@ -116,7 +125,7 @@ Public Class Demo003Tests
         Using part = Start("com2.2=7060", "com2.2.di=0x1")
             part.Click("buttonOpenCom")
             part.Click("buttonAutoScan")
-            Assert.True(part.ExitAnsweringNoWhileScanning("buttonExit", "panelDI0"))
+            Assert.True(part.ExitAnsweringNoWhileScanning("buttonExit", "panelDI0", "com2.2.di"))
         End Using
     End Sub
 End Class

@@ -56,6 +56,12 @@ Public Class Demo005Tests
             part.SetText("textBoxAO3", "-4")
             part.Click("buttonAO")
             Assert.Equal("1.5,0,0,-4", part.Rack("com2.5.ao"))
+
+            ' A box cleared to type anew leaves its channel as it is.
+            part.SetText("textBoxAO0", "")
+            part.SetText("textBoxAO1", "2")
+            part.Click("buttonAO")
+            Assert.Equal("1.5,2,0,-4", part.Rack("com2.5.ao"))
         End Using
     End Sub
 
@@ -106,7 +112,7 @@ Public Class Demo005Tests
         Using part = Start("com2.6=87055", "com2.6.di=0x1")
             part.Click("buttonOpenCOM")
             part.Click("buttonAutoScan")
-            Assert.True(part.ExitAnsweringNoWhileScanning("buttonExit", "DI0"))
+            Assert.True(part.ExitAnsweringNoWhileScanning("buttonExit", "DI0", "com2.6.di"))
         End Using
     End Sub
 End Class

@@ -74,6 +74,12 @@ Public Class Demo007Tests
             part.SetText("AO3", "10")
             part.Click("btnAO")
             Assert.Equal("1.5,-2,0,10", part.Rack("slot2.ao"))
+
+            ' A box cleared to type anew leaves its channel as it is.
+            part.SetText("AO0", "")
+            part.SetText("AO2", "5")
+            part.Click("btnAO")
+            Assert.Equal("1.5,-2,5,10", part.Rack("slot2.ao"))
         End Using
     End Sub
 
@@ -98,7 +104,7 @@ Public Class Demo007Tests
     Public Sub ExitClosesThePortWhileAskingAndNoReopensIt()
         Using part = Start("slot1=87055", "slot1.di=0x01")
             part.Click("btnAutoScanDI")
-            Assert.True(part.ExitAnsweringNoWhileScanning("btnExit", "panelDI0"))
+            Assert.True(part.ExitAnsweringNoWhileScanning("btnExit", "panelDI0", "slot1.di"))
         End Using
     End Sub
 End Class

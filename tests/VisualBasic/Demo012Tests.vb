@@ -34,6 +34,9 @@ Public Class Demo012Tests
             part.SetText("textBoxDO", "513")
             part.Click("buttonDO")
             Assert.Equal("0x201", part.Rack("com2.1.slot1.do"))
+            part.SetText("textBoxDO", "")
+            part.Click("buttonDO")
+            Assert.Equal("0x201", part.Rack("com2.1.slot1.do"))
         End Using
     End Sub
 
@@ -56,6 +59,12 @@ Public Class Demo012Tests
             part.SetText("textBoxAO2", "-1")
             part.Click("buttonAO")
             Assert.Equal("0,2.5,-1,0", part.Rack("com2.1.slot3.ao"))
+
+            ' A box cleared to type anew leaves its channel as it is.
+            part.SetText("textBoxAO1", "")
+            part.SetText("textBoxAO3", "4")
+            part.Click("buttonAO")
+            Assert.Equal("0,2.5,-1,4", part.Rack("com2.1.slot3.ao"))
         End Using
     End Sub
 
@@ -94,6 +103,12 @@ Public Class Demo012Tests
             part.SetText("textBoxTimeOut", "250")
             part.Check("checkBoxDO4", True)
             Assert.Equal("0x10", part.Rack("com2.4.slot6.do"))
+            ' Clearing a box, or the empty last net id, keeps the value in use.
+            part.Pick("comboBoxNetID", "")
+            part.SetText("textBoxSlot2", "")
+            part.SetText("textBoxTimeOut", "")
+            part.Check("checkBoxDO0", True)
+            Assert.Equal("0x11", part.Rack("com2.4.slot6.do"))
             part.SetText("textBoxSlot2", "7")
             part.Check("checkBoxDO5", True)
             Assert.Null(part.Rack("com2.4.slot7.do"))
@@ -106,7 +121,7 @@ Public Class Demo012Tests
         Using part = Start("com2.1.slot0=8053", "com2.1.slot0.di=0x1")
             part.Click("buttonOpenCOM")
             part.Click("buttonAutoScan")
-            Assert.True(part.ExitAnsweringNoWhileScanning("buttonExit", "DI0"))
+            Assert.True(part.ExitAnsweringNoWhileScanning("buttonExit", "DI0", "com2.1.slot0.di"))
         End Using
     End Sub
 End Class

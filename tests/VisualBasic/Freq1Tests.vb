@@ -34,6 +34,10 @@ Public Class Freq1Tests
             Assert.Equal("1", part.Text("textBoxModeB0"))
             Assert.Equal("6", part.Text("textBoxModeA3"))
             Assert.Equal("A", part.Text("textBoxModeB3"))
+
+            part.SetText("textBoxMode", "")
+            part.Click("buttonSetMode")
+            Assert.Equal("10,1,2,3,4,5,6,10", part.Rack("slot3.mode"))
         End Using
     End Sub
 
@@ -91,6 +95,10 @@ Public Class Freq1Tests
             Assert.Equal("6", part.Text("textBoxHighVV"))
             part.SetText("textBoxLowTT", "30")
             part.SetText("textBoxHighVV", "-60")
+            part.Click("button2")
+            Assert.Equal("1,2,30,4,5,-60", part.Rack("slot1.freqconfig"))
+
+            part.SetText("textBoxAutoVV", "")
             part.Click("button2")
             Assert.Equal("1,2,30,4,5,-60", part.Rack("slot1.freqconfig"))
         End Using

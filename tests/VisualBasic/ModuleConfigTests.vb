@@ -62,6 +62,11 @@ Public Class ModuleConfigTests
             Assert.Equal("0x1A,0x02", part.Rack("slot1.config"))
             part.Click("buttonReadConfig")
             Assert.Equal("1A", part.Text("textBoxReadType"))
+
+            part.SetText("textBoxTypeCode", "")
+            part.Click("buttonSetConfig")
+            Assert.Equal("", part.Text("textBoxSetErrorCode"))
+            Assert.Equal("0x1A,0x02", part.Rack("slot1.config"))
         End Using
     End Sub
 

@@ -25,6 +25,10 @@ Public Class UpCount1Tests
             Assert.Equal("B", part.Text("textBoxModeA0"))
             Assert.Equal("0", part.Text("textBoxModeA1"))
             Assert.Equal("B", part.Text("textBoxModeB3"))
+
+            part.SetText("textBoxMode", "")
+            part.Click("buttonSetMode")
+            Assert.Equal("11,0,0,0,0,0,0,11", part.Rack("slot1.mode"))
         End Using
     End Sub
 
