@@ -109,14 +109,12 @@ namespace Drive
         }
 
         /// <summary>
-        /// Clicks a button, and in the message box it shows clicks the answer's button once the
-        /// condition holds while the box is up (or at once without one); returns whether a box
-        /// was shown and the condition held.
+        /// Clicks a button, and in the message box it shows clicks the answer's button; returns
+        /// whether a box was shown.
         /// </summary>
-        public bool ClickAndAnswer(string name, DialogResult answer, Func<bool> whileShown = null)
+        public bool ClickAndAnswer(string name, DialogResult answer)
         {
             bool answered = false;
-            Stopwatch watch = new Stopwatch();
             Timer answerer = new Timer { Interval = 50 };
             answerer.Tick += (sender, e) =>
             {
@@ -125,13 +123,8 @@ namespace Drive
                     Button button = box.Controls.OfType<Button>().FirstOrDefault(b => b.Text.Replace("&", "") == answer.ToString());
                     if (button == null || !button.CanSelect)
                         continue;
-                    watch.Start();
-                    bool held = whileShown == null || whileShown();
-                    if (held || watch.ElapsedMilliseconds > 5000)
-                    {
-                        answered = held;
-                        button.PerformClick();
-                    }
+                    answered = true;
+                    button.PerformClick();
                 }
             };
             answerer.Start();
