@@ -374,7 +374,7 @@ namespace Demo
             btnAutoScanDI.Location = new System.Drawing.Point(152, 152);
             btnAutoScanDI.Size = new System.Drawing.Size(144, 24);
             btnAutoScanDI.Text = "Auto Scan DI Enable";
-            btnAutoScanDI.Click += new System.EventHandler(button2_Click);
+            btnAutoScanDI.Click += new System.EventHandler(btnAutoScanDI_Click);
             // 
             // label2
             // 
@@ -727,7 +727,7 @@ namespace Demo
         }
 
         //Auto Scan DI
-        private void button2_Click(object sender, System.EventArgs e)
+        private void btnAutoScanDI_Click(object sender, System.EventArgs e)
         {
             // Enabling auto scan disables the manual button, so a manual read and a timer read
             // never both come from this panel.

@@ -179,7 +179,7 @@ namespace Demo
 			this.textBoxTimeOut.Location = new System.Drawing.Point(392, 80);
 			this.textBoxTimeOut.Size = new System.Drawing.Size(64, 22);
 			this.textBoxTimeOut.Text = "100";
-			this.textBoxTimeOut.TextChanged += new System.EventHandler(this.textBox1_TextChanged);
+			this.textBoxTimeOut.TextChanged += new System.EventHandler(this.textBoxTimeOut_TextChanged);
 			// 
 			// label7
 			// 
@@ -507,7 +507,7 @@ namespace Demo
 			this.buttonAutoScan.Location = new System.Drawing.Point(24, 304);
 			this.buttonAutoScan.Size = new System.Drawing.Size(168, 48);
 			this.buttonAutoScan.Text = "Auto Scan DI/AI Enable";
-			this.buttonAutoScan.Click += new System.EventHandler(this.button2_Click);
+			this.buttonAutoScan.Click += new System.EventHandler(this.buttonAutoScan_Click);
 			// 
 			// timer1
 			// 
@@ -635,7 +635,7 @@ namespace Demo
 		/// Runs on every keystroke. Empty or non-numeric text, or a value above 65535, keeps the
 		/// previous timeout.
 		/// </summary>
-		private void textBox1_TextChanged(object sender, System.EventArgs e)
+		private void textBoxTimeOut_TextChanged(object sender, System.EventArgs e)
 		{
 			ushort value;
 			if (UInt16.TryParse(textBoxTimeOut.Text, out value))
@@ -741,7 +741,7 @@ namespace Demo
 			/// While the timer polls, the manual DI and AI buttons stay disabled. They come back
 			/// only when polling is switched off.
 			/// </summary>
-			private void button2_Click(object sender, System.EventArgs e)
+			private void buttonAutoScan_Click(object sender, System.EventArgs e)
 			{
 				if(timer1.Enabled == true)
 				{
