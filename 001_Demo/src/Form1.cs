@@ -613,17 +613,17 @@ namespace Demo
 			textBoxAISlot.Text = System.Convert.ToString(slot17);
 			if (find24)
 			{
-				labelAO.Text = "I-8024 Card in " + System.Convert.ToInt16(slot24) + " Slot";
+				labelAO.Text = "I-8024 Card in " + slot24 + " Slot";
 			}else
 			{
-				labelAO.Text = "I-8024 Card "+ System.Convert.ToInt16(slot24) + " Slot not found";
+				labelAO.Text = "I-8024 Card "+ slot24 + " Slot not found";
 			}
 			if (find17)
 			{
-				labelAI.Text = "I-8017H Card in " + System.Convert.ToInt16(slot17) + " Slot";
+				labelAI.Text = "I-8017H Card in " + slot17 + " Slot";
 			}else
 			{
-				labelAI.Text = "I-8017H Card "+ System.Convert.ToInt16(slot17) + " Slot not found";
+				labelAI.Text = "I-8017H Card "+ slot17 + " Slot not found";
 			}
 		}//Form1_Load
 
@@ -642,7 +642,7 @@ namespace Demo
 				btnAO.Enabled = true;
 				textBoxAOSlot.Text = System.Convert.ToString(slot24);
 				button1.Enabled = true;
-				labelAO.Text ="I-8024 Card in " + System.Convert.ToInt16(slot24) + " Slot";
+				labelAO.Text ="I-8024 Card in " + slot24 + " Slot";
 			}
 			else
 			{
@@ -650,7 +650,7 @@ namespace Demo
 				panel1.Enabled = false;
 				btnAO.Enabled = false;
 				button1.Enabled = false;
-				labelAO.Text = "I-8024 Card " + System.Convert.ToInt16(i) + " Slot not found";
+				labelAO.Text = "I-8024 Card " + i + " Slot not found";
 			}
 		}//comboSlot24_SelectedValueChanged
 
@@ -670,7 +670,7 @@ namespace Demo
 				btnManualScan.Enabled = !timer1.Enabled;
 				textBoxAISlot.Text = System.Convert.ToString(slot17);
 				button2.Enabled = true;
-				labelAI.Text = "I-8017H Card in " + System.Convert.ToInt16(slot17) + " Slot";
+				labelAI.Text = "I-8017H Card in " + slot17 + " Slot";
 			}
 			else
 			{
@@ -679,7 +679,7 @@ namespace Demo
 				btnAutoScan.Enabled = false;
 				btnManualScan.Enabled = false;
 				button2.Enabled = false;
-				labelAI.Text = "I-8017H Card "+ System.Convert.ToInt16(i) + " Slot not found";
+				labelAI.Text = "I-8017H Card "+ i + " Slot not found";
 			}
 		
 		}//comboSlot17_SelectedValueChanged

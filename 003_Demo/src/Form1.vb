@@ -32,8 +32,8 @@ Public Class Form1
        comboBoxParity.Text = "None"
        comboBoxStop.Text = "1"
        ' baudrate and timeout have no initializer, so they are set here.
-       baudrate = Convert.ToUInt32(9600)
-       timeout = Convert.ToUInt16(200)
+       baudrate = 9600
+       timeout = 200
        ' The addresses have no initializer and come from the text boxes, which the designer fills
        ' with 2, 3 and 1.
        address_7060 = Convert.ToByte(textBox7060.Text)

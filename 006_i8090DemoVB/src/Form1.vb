@@ -54,7 +54,7 @@ Partial Public Class Form1
         Else
             StrTmp = "I-8090 Card all Slot Not found"
             labelMsg.Text = StrTmp
-            comboBox1.Text = Convert.ToString(1)
+            comboBox1.Text = "1"
         End If
     End Sub
 

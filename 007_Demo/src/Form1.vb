@@ -106,7 +106,7 @@ Public Class Form1
 
         ' All eight outputs are written in one call, so every unchecked box drives its output off,
         ' not only the ones just changed.
-        Wcon.i87055.DO_8(slot87055, CType(do87055, System.Byte))
+        Wcon.i87055.DO_8(slot87055, do87055)
     End Sub
 
     Private Sub btnManualDI_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnManualDI.Click
@@ -258,21 +258,20 @@ Public Class Form1
 
         ' A box that holds no number, such as one cleared to type anew, leaves its channel as it is.
         If Double.TryParse(AO0.Text, Fao87024) Then
-            ' The Double is narrowed to Single for the call, and the channel index goes in as a Byte
-            ' from 0 to 3.
-            Wcon.i87024.AnalogOut(slot87024, CType(0, System.Byte), CType(Fao87024, Single))
+            ' The Double is narrowed to Single for the call, and the channel index is 0 to 3.
+            Wcon.i87024.AnalogOut(slot87024, 0, CType(Fao87024, Single))
         End If
 
         If Double.TryParse(AO1.Text, Fao87024) Then
-            Wcon.i87024.AnalogOut(slot87024, CType(1, System.Byte), CType(Fao87024, Single))
+            Wcon.i87024.AnalogOut(slot87024, 1, CType(Fao87024, Single))
         End If
 
         If Double.TryParse(AO2.Text, Fao87024) Then
-            Wcon.i87024.AnalogOut(slot87024, CType(2, System.Byte), CType(Fao87024, Single))
+            Wcon.i87024.AnalogOut(slot87024, 2, CType(Fao87024, Single))
         End If
 
         If Double.TryParse(AO3.Text, Fao87024) Then
-            Wcon.i87024.AnalogOut(slot87024, CType(3, System.Byte), CType(Fao87024, Single))
+            Wcon.i87024.AnalogOut(slot87024, 3, CType(Fao87024, Single))
         End If
     End Sub
 
@@ -281,7 +280,7 @@ Public Class Form1
         ' are shown.
         Dim aiData(8) As Single
 
-        Wcon.i87017.AnalogIn_All(slot87017, CType(0, System.Byte), aiData)
+        Wcon.i87017.AnalogIn_All(slot87017, 0, aiData)
 
         AI0.Text = Convert.ToString(aiData(0))
         AI1.Text = Convert.ToString(aiData(1))
@@ -313,7 +312,7 @@ Public Class Form1
     Private Sub Timer2_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer2.Tick
         Dim aiData(8) As Single
 
-        Wcon.i87017.AnalogIn_All(slot87017, CType(0, System.Byte), aiData)
+        Wcon.i87017.AnalogIn_All(slot87017, 0, aiData)
 
         AI0.Text = Convert.ToString(aiData(0))
         AI1.Text = Convert.ToString(aiData(1))

@@ -770,16 +770,16 @@ namespace Demo
             double ao0, ao1, ao2, ao3;
             // The second argument is the channel number, 0 to 3.
             if (Double.TryParse(AO0.Text, out ao0))
-                Wcon.i87024.AnalogOut(slot87024, (Byte)0, (float)ao0);
+                Wcon.i87024.AnalogOut(slot87024, 0, (float)ao0);
 
             if (Double.TryParse(AO1.Text, out ao1))
-                Wcon.i87024.AnalogOut(slot87024, (Byte)1, (float)ao1);
+                Wcon.i87024.AnalogOut(slot87024, 1, (float)ao1);
 
             if (Double.TryParse(AO2.Text, out ao2))
-                Wcon.i87024.AnalogOut(slot87024, (Byte)2, (float)ao2);
+                Wcon.i87024.AnalogOut(slot87024, 2, (float)ao2);
 
             if (Double.TryParse(AO3.Text, out ao3))
-                Wcon.i87024.AnalogOut(slot87024, (Byte)3, (float)ao3);          
+                Wcon.i87024.AnalogOut(slot87024, 3, (float)ao3);          
 
         }
 
@@ -807,7 +807,7 @@ namespace Demo
             // indexed by channel.
             float[] gData = new float[8];
             // The second argument is passed as 0 on every read.
-            Wcon.i87017.AnalogIn_All(slot87017, (Byte)0, gData);
+            Wcon.i87017.AnalogIn_All(slot87017, 0, gData);
 
             AI0.Text = System.Convert.ToString(gData[0]);
             AI1.Text = System.Convert.ToString(gData[1]);
@@ -827,7 +827,7 @@ namespace Demo
         private void timer2_Tick(object sender, System.EventArgs e)
         {
             float[] gData = new float[8];
-            Wcon.i87017.AnalogIn_All(slot87017, (Byte)0, gData);
+            Wcon.i87017.AnalogIn_All(slot87017, 0, gData);
 
             AI0.Text = System.Convert.ToString(gData[0]);        
             AI1.Text = System.Convert.ToString(gData[1]);

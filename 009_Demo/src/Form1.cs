@@ -857,7 +857,7 @@ namespace Demo
 		private void trackBar1_ValueChanged(object sender, System.EventArgs e)
 		{
 			textBoxAO.Text = trackBar1.Value.ToString();
-			DCONCE.Dcon.i7021.AnalogOut(port, address_7021, (float)trackBar1.Value, checksum, timeout);
+			DCONCE.Dcon.i7021.AnalogOut(port, address_7021, trackBar1.Value, checksum, timeout);
 		}
 
 
