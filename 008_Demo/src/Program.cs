@@ -85,8 +85,7 @@ namespace Demo
         public Byte slot87017 = 3;
 
         /// <summary>
-        /// The form has no designer file content; all layout and event wiring is done in
-        /// InitializeComponent below.
+        /// All layout and event wiring is done in InitializeComponent below.
         /// </summary>
         public Form1()
         {
