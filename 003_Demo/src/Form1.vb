@@ -213,7 +213,8 @@ Public Class Form1
        Me.Close
    End Sub
    ''' <summary>
-   ''' The port is released before the prompt and opened again after it with the current settings.
+   ''' The port is released before the prompt and, if No keeps the form open, opened again with the
+   ''' current settings.
    ''' </summary>
    Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
        ' The auto scan stops while the port is closed for the question.

@@ -382,8 +382,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' The port is closed before the prompt and reopened afterward with the current settings,
-    ''' whatever the answer. Answering No sets e.Cancel, so the form stays open.
+    ''' The port is closed before the prompt. Answering No sets e.Cancel, so the form stays open,
+    ''' and reopens the port with the current settings.
     ''' </summary>
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
         Dim result As MsgBoxResult

@@ -519,9 +519,8 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Close_Com runs before the prompt, so the link is closed while the box is shown. Open_Com
-    ''' then runs with the current settings on either answer, which leaves the port open again if No
-    ''' cancels the close.
+    ''' Close_Com runs before the prompt, so the link is closed while the box is shown. Only if No
+    ''' cancels the close does Open_Com run again, with the current settings.
     ''' </summary>
     Private Sub Form1_Closing(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles Me.Closing
         ' The auto scan stops while the port is closed for the question.
